@@ -1,0 +1,297 @@
+Imports System.IO
+
+Module FileCleaner
+    Private i, b, x, d, y, it, l, pbm, xx, lx As Integer
+    ''' <summary>
+    ''' VB array bounds are inclusive, so ar holds 2*1024*1024+1 bytes and every loop that runs To
+    ''' 2*1024*1024 covers all of it.
+    ''' </summary>
+    Private ar(2 * 1024 * 1024) As Byte
+    Private r As New Random()
+    Private reportloaded As Boolean = False
+
+    ''' <summary>
+    ''' The count includes this process, so a second "zero" process closes Form1.
+    ''' </summary>
+    Sub CloseDuplicateProcesses()
+        Dim pos As Short = 0
+
+        For Each p As Process In Process.GetProcesses
+            If p.ProcessName.ToLower = "zero" Then
+                pos = pos + 1
+            End If
+
+            If pos >= 2 Then
+                Form1.Close()
+            End If
+        Next
+    End Sub
+
+    Public Sub clean(pathfile As String, df As Integer, m As Integer, lbl As String)
+        Try
+
+            If System.IO.File.Exists(pathfile) Then
+                cekfl(pathfile, lbl)
+                cekrb(m)
+                SetAttr(pathfile, vbNormal)
+                With Form1
+                    For xx = 1 To lx
+                        For it = 1 To l
+
+                            ' For lx = 11 the inner loop stops at it = 2, so each of the 11 outer
+                            ' passes writes only the it = 1 pattern.
+                            If lx = 11 And it = 2 Then
+                                Exit For
+                            End If
+
+                            ' OpenOrCreate starts at position 0 without truncating, so each pass
+                            ' writes over the existing bytes in place.
+                            Dim inFile As New _
+                                         System.IO.FileStream _
+                                                   (pathfile, _
+                                                    IO.FileMode.OpenOrCreate)
+
+                            d = 0
+                            ' b is the count of whole 2 MiB chunks; y is bytes per progress step,
+                            ' e.g. a 1,100 byte file with pbm = 11 gives y = 100.
+                            b = FileLen(pathfile) \ (2 * 1024 * 1024)
+                            y = FileLen(pathfile) \ pbm
+                            ' A file smaller than pbm would give y = 0 and a division by zero in x
+                            ' \ y and d Mod y.
+                            If y = 0 Then y = 1
+
+                            If FileLen(pathfile) > (2 * 1024 * 1024) Then
+                                If FileLen(pathfile) Mod (2 * 1024 * 1024) > 0 Then
+                                    For x = 0 To b - 1
+                                        methode(lx, it)
+                                        For i = 0 To (2 * 1024 * 1024)
+                                            checkpb()
+                                            inFile.WriteByte(ar(i))
+                                        Next
+                                    Next
+                                    methode(lx, it)
+                                    ' x indexes ar from 0, so the tail reuses the start of the
+                                    ' freshly filled buffer.
+                                    For x = 0 To FileLen(pathfile) Mod (2 * 1024 * 1024)
+                                        inFile.WriteByte(ar(x))
+                                    Next
+                                Else
+                                    For x = 0 To b
+                                        methode(lx, it)
+                                        For i = 0 To (2 * 1024 * 1024)
+                                            checkpb()
+                                            inFile.WriteByte(ar(i))
+                                        Next
+                                    Next
+                                End If
+                            Else
+                                methode(lx, it)
+                                For x = 0 To FileLen(pathfile)
+                                    If x > 0 Then
+                                        If (x \ y) > d Then
+                                            .StatusProgressBar.PerformStep()
+                                            Application.DoEvents()
+                                            d = x \ y
+                                        End If
+                                    End If
+                                    inFile.WriteByte(ar(x))
+                                Next
+                                ' Tiny files yield few or no steps, so the bar is set to 50, which
+                                ' is within both possible maxima.
+                                If FileLen(pathfile) < 50 Then
+                                    .StatusProgressBar.Value = 50
+                                End If
+                            End If
+
+                            inFile.Flush()
+                            inFile.Close()
+                        Next
+                    Next
+
+                End With
+                Dim newname As String
+                ' The nine renames come before Kill, so the final deleted name is random rather
+                ' than the original one.
+                newname = rnm(pathfile)
+                Kill(newname)
+
+                ' df lets this run at most one more call per file.
+                If df = 0 Then
+                    df = df + 1
+                    clean(pathfile, df, m, lbl)
+                End If
+                Form1.StatusProgressBar.Value = 0
+                Application.DoEvents()
+                System.Threading.Thread.Sleep(10)
+            Else
+                Exit Sub
+            End If
+        Catch ex As Exception
+            If Not reportloaded Then
+                report.Show()
+            End If
+
+            With report.List
+                Dim lviitem As ListViewItem
+                lviitem = .Items.Add(pathfile)
+                ' ex.ToString includes the stack trace, shown in the wide Exception column.
+                lviitem.SubItems.Add(ex.ToString)
+                report.List.Refresh()
+                Application.DoEvents()
+            End With
+        Finally
+
+        End Try
+    End Sub
+
+    Public Sub cleanfolder(pathfile As String, df As Integer)
+        Try
+            ' Subfolders are emptied and removed first because Directory.Delete here is not
+            ' recursive and fails on a folder that still has contents.
+            If IO.Directory.GetDirectories(pathfile).Length > 0 Then
+                Dim outfolder As String
+                For Each outfolder In IO.Directory.GetDirectories(pathfile)
+                    cleanfolder(outfolder, 0)
+                Next
+            End If
+            pathfile = rnm(pathfile)
+            IO.Directory.Delete(pathfile)
+        Catch
+            ' pathfile may already hold the renamed path, so the single retry targets whatever
+            ' name the folder now has.
+            If df = 0 Then
+                df = df + 1
+                cleanfolder(pathfile, df)
+            End If
+        End Try
+    End Sub
+
+    Private Sub methode(lx As Integer, it As Integer)
+        ' With lx = 1 only it = 1 refills ar; later passes reuse the zeros already there.
+        If lx = 1 And it = 1 Then
+            For i = 0 To (2 * 1024 * 1024)
+                ar(i) = 0
+            Next
+        ElseIf lx = 4 Then
+            If it = 1 Then
+                r.NextBytes(ar)
+            ElseIf it = 2 Then
+                For i = 0 To (2 * 1024 * 1024)
+                    ar(i) = 0
+                Next
+            ElseIf it = 3 Then
+                r.NextBytes(ar)
+            ElseIf it = 4 Then
+                For i = 0 To (2 * 1024 * 1024)
+                    ar(i) = 0
+                Next
+            End If
+        ElseIf lx = 11 Then
+            If it = 2 Then
+                For i = 0 To (2 * 1024 * 1024)
+                    ar(i) = 255
+                Next
+            ElseIf it = 1 Then
+                For i = 0 To (2 * 1024 * 1024)
+                    ar(i) = 0
+                Next
+            ElseIf it = 3 Then
+                r.NextBytes(ar)
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Renames nine times in the same folder and returns the final full path.
+    ''' </summary>
+    Private Function rnm(pathfile As String)
+        Dim newname, buffer, fln, chr As String
+        Dim nfln As Integer
+
+        buffer = pathfile
+        i = InStrRev(pathfile, "\")
+        ' The new name matches the old name's length, with at least 8 characters, e.g. "b.txt"
+        ' gets 8 random characters.
+        nfln = Len(pathfile) - i
+        fln = Left(pathfile, i)
+
+        If nfln <= 8 Then
+            nfln = 8
+        End If
+
+        chr = "0oQ8u7y6S5reB2Kq1E0kj4hNR6Ff7sU9n2bHOJY6z"
+
+        For i = 1 To 9
+            newname = ""
+            Do
+                Randomize()
+                buffer = Mid(chr, Int(Rnd() * Len(chr)) + 1, 1)
+                newname = newname + buffer
+            Loop Until Len(newname) >= nfln
+            buffer = fln + newname
+
+            Rename(pathfile, buffer)
+            pathfile = buffer
+            buffer = ""
+        Next
+
+        buffer = pathfile
+        Return buffer
+    End Function
+
+    Private Sub cekfl(pathfile, lbl)
+        Dim y As Integer = FileLen(pathfile), x As String
+        With Form1
+            If y < 1024 Then
+                x = y & " byte"
+            ElseIf y < 2 * 1024 * 1024 Then
+                ' Mid keeps the first 5 characters of the number, e.g. 3,000,000 bytes gives
+                ' "2.861 Mb".
+                x = Mid(y / 1024, 1, 5) & " Kb"
+            ElseIf y < 1073741824 Then
+                x = Mid(y / (1024 * 1024), 1, 5) & " Mb"
+            Else
+                x = Mid(y / (1024 * 1024 * 1024), 1, 5) & " Gb"
+            End If
+            Form1.Label2.Text = lbl & " Cleaning " & My.Computer.FileSystem.GetFileInfo(pathfile).Name & " ( " & x & " )."
+        End With
+        Application.DoEvents()
+    End Sub
+
+    Private Sub cekrb(m As Integer)
+        With Form1
+            ' Four passes of one pattern, bar maximum 100.
+            If m = 2 Then  'dod
+                lx = 1
+                l = 4
+                pbm = 11
+                .StatusProgressBar.Maximum = 100
+            ElseIf m = 3 Then 'gutmman
+                lx = 11
+                l = 3
+                pbm = 50
+                ' 11 passes, bar maximum 11 * 150 = 1650.
+                .StatusProgressBar.Maximum = 11 * 150
+            Else
+                lx = 1
+                l = 1
+                pbm = 11
+                .StatusProgressBar.Maximum = 100
+            End If
+        End With
+    End Sub
+
+    Private Sub checkpb()
+        d = d + 1
+        ' Steps the bar once every y bytes written.
+        If d Mod y = 0 Then
+            Form1.StatusProgressBar.PerformStep()
+            Application.DoEvents()
+        End If
+    End Sub
+
+    Public Sub loaded(ByVal s As Boolean)
+        reportloaded = s
+    End Sub
+
+End Module
