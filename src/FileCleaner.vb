@@ -19,6 +19,11 @@ Module FileCleaner
         For Each p As Process In Process.GetProcesses
             If p.ProcessName.ToLower = "zero" Then
                 pos = pos + 1
+            ElseIf p.ProcessName.ToLower.StartsWith("mono") Then
+                ' Under Mono another copy is named after the runtime; its command line runs zero.exe.
+                For Each arg As String In IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Split(ChrW(0))
+                    If IO.Path.GetFileName(arg).ToLower = "zero.exe" Then pos = pos + 1
+                Next
             End If
 
             If pos >= 2 Then
