@@ -214,7 +214,7 @@ Module FileCleaner
         Dim nfln As Integer
 
         buffer = pathfile
-        i = InStrRev(pathfile, "\")
+        i = InStrRev(pathfile, IO.Path.DirectorySeparatorChar)
         ' The new name matches the old name's length, with at least 8 characters, e.g. "b.txt"
         ' gets 8 random characters.
         nfln = Len(pathfile) - i

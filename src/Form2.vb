@@ -33,7 +33,7 @@ Public Class Form2
         End If
     End Sub
 
-    Private Sub me_unload()
+    Private Sub me_unload() Handles Me.FormClosing
         Form1.CheckBox1.Checked = False
     End Sub
 
