@@ -1,10 +1,11 @@
 Imports System.IO
 
 Module FileCleaner
-    Private i, b, x, d, y, it, l, pbm, xx, lx As Integer
+    Private i, b, x, it, l, pbm, xx, lx As Integer
+    Private d, y As Long
     ''' <summary>
-    ''' VB array bounds are inclusive, so ar holds 2*1024*1024+1 bytes and every loop that runs To
-    ''' 2*1024*1024 covers all of it.
+    ''' VB array bounds are inclusive, so ar holds 2*1024*1024+1 bytes; the fill loops that run To
+    ''' 2*1024*1024 cover all of it, and each chunk writes its first 2*1024*1024 bytes.
     ''' </summary>
     Private ar(2 * 1024 * 1024) As Byte
     Private r As New Random()
@@ -51,7 +52,7 @@ Module FileCleaner
 
                             ' OpenOrCreate starts at position 0 without truncating, so each pass
                             ' writes over the existing bytes in place.
-                            Dim inFile As New _
+                            Using inFile As New _
                                          System.IO.FileStream _
                                                    (pathfile, _
                                                     IO.FileMode.OpenOrCreate)
@@ -69,7 +70,7 @@ Module FileCleaner
                                 If FileLen(pathfile) Mod (2 * 1024 * 1024) > 0 Then
                                     For x = 0 To b - 1
                                         methode(lx, it)
-                                        For i = 0 To (2 * 1024 * 1024)
+                                        For i = 0 To (2 * 1024 * 1024) - 1
                                             checkpb()
                                             inFile.WriteByte(ar(i))
                                         Next
@@ -77,13 +78,13 @@ Module FileCleaner
                                     methode(lx, it)
                                     ' x indexes ar from 0, so the tail reuses the start of the
                                     ' freshly filled buffer.
-                                    For x = 0 To FileLen(pathfile) Mod (2 * 1024 * 1024)
+                                    For x = 0 To FileLen(pathfile) Mod (2 * 1024 * 1024) - 1
                                         inFile.WriteByte(ar(x))
                                     Next
                                 Else
-                                    For x = 0 To b
+                                    For x = 0 To b - 1
                                         methode(lx, it)
-                                        For i = 0 To (2 * 1024 * 1024)
+                                        For i = 0 To (2 * 1024 * 1024) - 1
                                             checkpb()
                                             inFile.WriteByte(ar(i))
                                         Next
@@ -91,7 +92,7 @@ Module FileCleaner
                                 End If
                             Else
                                 methode(lx, it)
-                                For x = 0 To FileLen(pathfile)
+                                For x = 0 To FileLen(pathfile) - 1
                                     If x > 0 Then
                                         If (x \ y) > d Then
                                             .StatusProgressBar.PerformStep()
@@ -110,6 +111,7 @@ Module FileCleaner
 
                             inFile.Flush()
                             inFile.Close()
+                            End Using
                         Next
                     Next
 
@@ -245,7 +247,7 @@ Module FileCleaner
     End Function
 
     Private Sub cekfl(pathfile, lbl)
-        Dim y As Integer = FileLen(pathfile), x As String
+        Dim y As Long = FileLen(pathfile), x As String
         With Form1
             If y < 1024 Then
                 x = y & " byte"

@@ -16,6 +16,10 @@ Public Class ShredTests
         Dim tree As String = Directory.CreateDirectory(Path.Combine(folder, "tree", "sub", "deep")).Parent.Parent.FullName
         File.WriteAllText(Path.Combine(tree, "top.txt"), "secret")
         File.WriteAllBytes(Path.Combine(tree, "sub", "deep", "low.bin"), New Byte(5000) {})
+        ' Over 2 GiB, past what an Integer counts.
+        Using huge As FileStream = File.Create(Path.Combine(tree, "huge.bin"))
+            huge.SetLength(2147483648L + 100)
+        End Using
 
         Shred(1, lone, tree)
 
