@@ -4,8 +4,8 @@ Public Class create
     ''' first 2,097,152 (2 MiB).
     ''' </summary>
     Private buffer(0 To 2097152) As Byte
-    Private progressCount As Integer
-    Private progressStep As Integer
+    Private progressCount As Long
+    Private progressStep As Long
     Private fsb As String
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -53,14 +53,14 @@ Public Class create
         ' Inputs stay disabled while writing, because DoEvents during the write would otherwise
         ' let Create or Browse start again.
         control(False)
-        Call createb(Me.TextBox1.Text, CLng(Me.TextBox2.Text), cb)
+        Dim created As Boolean = createb(Me.TextBox1.Text, CLng(Me.TextBox2.Text), cb)
         Application.DoEvents()
         Threading.Thread.Sleep(10)
-        MsgBox(" Create Binary SUCCESS", MsgBoxStyle.Information, "Success")
+        If created Then MsgBox(" Create Binary SUCCESS", MsgBoxStyle.Information, "Success")
         control(True)
     End Sub
 
-    Private Sub createb(ByVal pathfile As String, ByVal fl As Long, ByVal c As Integer)
+    Private Function createb(ByVal pathfile As String, ByVal fl As Long, ByVal c As Integer) As Boolean
         Dim r As New Random
         Dim fs As System.IO.FileStream
         Dim i, a1 As Integer
@@ -74,6 +74,7 @@ Public Class create
         Call cekcb(c)
         Try
             fs = New System.IO.FileStream(pathfile, System.IO.FileMode.CreateNew)
+            Using fs
             progressCount = 0
             ' Number of full 2 MiB blocks, e.g. fl = 5,000,000 gives 2 blocks and a 805,696-byte
             ' tail.
@@ -128,10 +129,14 @@ Public Class create
             fs.Close()
             WriteProgressBar.Value = 0
             System.Windows.Forms.Application.DoEvents()
+            End Using
+            Return True
         Catch ex As Exception
+            WriteProgressBar.Value = 0
             MsgBox(ex.ToString)
+            Return False
         End Try
-    End Sub
+    End Function
 
     Private Sub cekcb(ByVal c As Integer)
         Dim x As Integer

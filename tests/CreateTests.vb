@@ -27,4 +27,14 @@ Public Class CreateTests
     Public Sub NonNumericSizeWritesNothing()
         Assert.False(File.Exists(Create("12ab", 0)))
     End Sub
+
+    <Fact>
+    Public Sub WriteErrorIsNotReportedAsSuccess()
+        With Forms.create
+            .Show()
+            .TextBox1.Text = Path.Combine(NewFolder(), "missing", "ZERO Binary")
+            .TextBox2.Text = "50"
+            Assert.NotEqual("Success", Assert.Single(Answering(AddressOf .Button2.PerformClick)))
+        End With
+    End Sub
 End Class
