@@ -1,8 +1,8 @@
 Imports System.IO
 
 Module FileCleaner
-    Private i, b, x, it, l, pbm, xx, lx As Integer
-    Private d, y As Long
+    Private i, chunks, x, pass, passes, stepsPerPass, round, rounds As Integer
+    Private progressCount, progressStep As Long
     ''' <summary>
     ''' VB array bounds are inclusive, so ar holds 2*1024*1024+1 bytes; the fill loops that run To
     ''' 2*1024*1024 cover all of it, and each chunk writes its first 2*1024*1024 bytes.
@@ -15,19 +15,19 @@ Module FileCleaner
     ''' The count includes this process, so a second "zero" process closes Form1.
     ''' </summary>
     Sub CloseDuplicateProcesses()
-        Dim pos As Short = 0
+        Dim copies As Short = 0
 
         For Each p As Process In Process.GetProcesses
             If p.ProcessName.ToLower = "zero" Then
-                pos = pos + 1
+                copies = copies + 1
             ElseIf p.ProcessName.ToLower.StartsWith("mono") Then
                 ' Under Mono another copy is named after the runtime; its command line runs zero.exe.
                 For Each arg As String In IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Split(ChrW(0))
-                    If IO.Path.GetFileName(arg).ToLower = "zero.exe" Then pos = pos + 1
+                    If IO.Path.GetFileName(arg).ToLower = "zero.exe" Then copies = copies + 1
                 Next
             End If
 
-            If pos >= 2 Then
+            If copies >= 2 Then
                 Form1.Close()
             End If
         Next
@@ -41,12 +41,12 @@ Module FileCleaner
                 cekrb(m)
                 SetAttr(pathfile, vbNormal)
                 With Form1
-                    For xx = 1 To lx
-                        For it = 1 To l
+                    For round = 1 To rounds
+                        For pass = 1 To passes
 
-                            ' For lx = 11 the inner loop stops at it = 2, so each of the 11 outer
-                            ' passes writes only the it = 1 pattern.
-                            If lx = 11 And it = 2 Then
+                            ' For rounds = 11 the inner loop stops at pass = 2, so each of the 11
+                            ' rounds writes only the pass = 1 pattern.
+                            If rounds = 11 And pass = 2 Then
                                 Exit For
                             End If
 
@@ -57,33 +57,33 @@ Module FileCleaner
                                                    (pathfile, _
                                                     IO.FileMode.OpenOrCreate)
 
-                            d = 0
-                            ' b is the count of whole 2 MiB chunks; y is bytes per progress step,
-                            ' e.g. a 1,100 byte file with pbm = 11 gives y = 100.
-                            b = FileLen(pathfile) \ (2 * 1024 * 1024)
-                            y = FileLen(pathfile) \ pbm
-                            ' A file smaller than pbm would give y = 0 and a division by zero in x
-                            ' \ y and d Mod y.
-                            If y = 0 Then y = 1
+                            progressCount = 0
+                            ' chunks is the count of whole 2 MiB chunks; progressStep is bytes per
+                            ' bar step, e.g. a 1,100 byte file with stepsPerPass = 11 gives 100.
+                            chunks = FileLen(pathfile) \ (2 * 1024 * 1024)
+                            progressStep = FileLen(pathfile) \ stepsPerPass
+                            ' A file smaller than stepsPerPass would give progressStep = 0 and a
+                            ' division by zero in x \ progressStep and progressCount Mod progressStep.
+                            If progressStep = 0 Then progressStep = 1
 
                             If FileLen(pathfile) > (2 * 1024 * 1024) Then
                                 If FileLen(pathfile) Mod (2 * 1024 * 1024) > 0 Then
-                                    For x = 0 To b - 1
-                                        methode(lx, it)
+                                    For x = 0 To chunks - 1
+                                        methode(rounds, pass)
                                         For i = 0 To (2 * 1024 * 1024) - 1
                                             checkpb()
                                             inFile.WriteByte(ar(i))
                                         Next
                                     Next
-                                    methode(lx, it)
+                                    methode(rounds, pass)
                                     ' x indexes ar from 0, so the tail reuses the start of the
                                     ' freshly filled buffer.
                                     For x = 0 To FileLen(pathfile) Mod (2 * 1024 * 1024) - 1
                                         inFile.WriteByte(ar(x))
                                     Next
                                 Else
-                                    For x = 0 To b - 1
-                                        methode(lx, it)
+                                    For x = 0 To chunks - 1
+                                        methode(rounds, pass)
                                         For i = 0 To (2 * 1024 * 1024) - 1
                                             checkpb()
                                             inFile.WriteByte(ar(i))
@@ -91,13 +91,13 @@ Module FileCleaner
                                     Next
                                 End If
                             Else
-                                methode(lx, it)
+                                methode(rounds, pass)
                                 For x = 0 To FileLen(pathfile) - 1
                                     If x > 0 Then
-                                        If (x \ y) > d Then
+                                        If (x \ progressStep) > progressCount Then
                                             .StatusProgressBar.PerformStep()
                                             Application.DoEvents()
-                                            d = x \ y
+                                            progressCount = x \ progressStep
                                         End If
                                     End If
                                     inFile.WriteByte(ar(x))
@@ -173,36 +173,36 @@ Module FileCleaner
         End Try
     End Sub
 
-    Private Sub methode(lx As Integer, it As Integer)
-        ' With lx = 1 only it = 1 refills ar; later passes reuse the zeros already there.
-        If lx = 1 And it = 1 Then
+    Private Sub methode(rounds As Integer, pass As Integer)
+        ' With rounds = 1 only pass = 1 refills ar; later passes reuse the zeros already there.
+        If rounds = 1 And pass = 1 Then
             For i = 0 To (2 * 1024 * 1024)
                 ar(i) = 0
             Next
-        ElseIf lx = 4 Then
-            If it = 1 Then
+        ElseIf rounds = 4 Then
+            If pass = 1 Then
                 r.NextBytes(ar)
-            ElseIf it = 2 Then
+            ElseIf pass = 2 Then
                 For i = 0 To (2 * 1024 * 1024)
                     ar(i) = 0
                 Next
-            ElseIf it = 3 Then
+            ElseIf pass = 3 Then
                 r.NextBytes(ar)
-            ElseIf it = 4 Then
+            ElseIf pass = 4 Then
                 For i = 0 To (2 * 1024 * 1024)
                     ar(i) = 0
                 Next
             End If
-        ElseIf lx = 11 Then
-            If it = 2 Then
+        ElseIf rounds = 11 Then
+            If pass = 2 Then
                 For i = 0 To (2 * 1024 * 1024)
                     ar(i) = 255
                 Next
-            ElseIf it = 1 Then
+            ElseIf pass = 1 Then
                 For i = 0 To (2 * 1024 * 1024)
                     ar(i) = 0
                 Next
-            ElseIf it = 3 Then
+            ElseIf pass = 3 Then
                 r.NextBytes(ar)
             End If
         End If
@@ -269,29 +269,29 @@ Module FileCleaner
         With Form1
             ' Four passes of one pattern, bar maximum 100.
             If m = 2 Then  'dod
-                lx = 1
-                l = 4
-                pbm = 11
+                rounds = 1
+                passes = 4
+                stepsPerPass = 11
                 .StatusProgressBar.Maximum = 100
             ElseIf m = 3 Then 'gutmman
-                lx = 11
-                l = 3
-                pbm = 50
+                rounds = 11
+                passes = 3
+                stepsPerPass = 50
                 ' 11 passes, bar maximum 11 * 150 = 1650.
                 .StatusProgressBar.Maximum = 11 * 150
             Else
-                lx = 1
-                l = 1
-                pbm = 11
+                rounds = 1
+                passes = 1
+                stepsPerPass = 11
                 .StatusProgressBar.Maximum = 100
             End If
         End With
     End Sub
 
     Private Sub checkpb()
-        d = d + 1
-        ' Steps the bar once every y bytes written.
-        If d Mod y = 0 Then
+        progressCount = progressCount + 1
+        ' Steps the bar once every progressStep bytes written.
+        If progressCount Mod progressStep = 0 Then
             Form1.StatusProgressBar.PerformStep()
             Application.DoEvents()
         End If
