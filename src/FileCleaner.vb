@@ -52,10 +52,7 @@ Module FileCleaner
 
                             ' OpenOrCreate starts at position 0 without truncating, so each pass
                             ' writes over the existing bytes in place.
-                            Using inFile As New _
-                                         System.IO.FileStream _
-                                                   (pathfile, _
-                                                    IO.FileMode.OpenOrCreate)
+                            Using inFile As New System.IO.FileStream(pathfile, IO.FileMode.OpenOrCreate)
 
                             progressCount = 0
                             ' chunks is the count of whole 2 MiB chunks; progressStep is bytes per
@@ -116,11 +113,9 @@ Module FileCleaner
                     Next
 
                 End With
-                Dim newname As String
                 ' The nine renames come before Kill, so the final deleted name is random rather
                 ' than the original one.
-                newname = rnm(pathfile)
-                Kill(newname)
+                Kill(rnm(pathfile))
 
                 ' df lets this run at most one more call per file.
                 If df = 0 Then
@@ -130,8 +125,6 @@ Module FileCleaner
                 Form1.StatusProgressBar.Value = 0
                 Application.DoEvents()
                 System.Threading.Thread.Sleep(10)
-            Else
-                Exit Sub
             End If
         Catch ex As Exception
             If Not reportloaded Then
@@ -146,8 +139,6 @@ Module FileCleaner
                 report.List.Refresh()
                 Application.DoEvents()
             End With
-        Finally
-
         End Try
     End Sub
 
@@ -211,11 +202,10 @@ Module FileCleaner
     ''' <summary>
     ''' Renames nine times in the same folder and returns the final full path.
     ''' </summary>
-    Private Function rnm(pathfile As String)
+    Private Function rnm(pathfile As String) As String
         Dim newname, buffer, fln, chr As String
         Dim nfln As Integer
 
-        buffer = pathfile
         i = InStrRev(pathfile, IO.Path.DirectorySeparatorChar)
         ' The new name matches the old name's length, with at least 8 characters, e.g. "b.txt"
         ' gets 8 random characters.
@@ -239,14 +229,12 @@ Module FileCleaner
 
             Rename(pathfile, buffer)
             pathfile = buffer
-            buffer = ""
         Next
 
-        buffer = pathfile
-        Return buffer
+        Return pathfile
     End Function
 
-    Private Sub cekfl(pathfile, lbl)
+    Private Sub cekfl(pathfile As String, lbl As String)
         Dim y As Long = FileLen(pathfile), x As String
         With Form1
             If y < 1024 Then
@@ -260,7 +248,7 @@ Module FileCleaner
             Else
                 x = Mid(y / (1024 * 1024 * 1024), 1, 5) & " Gb"
             End If
-            Form1.Label2.Text = lbl & " Cleaning " & My.Computer.FileSystem.GetFileInfo(pathfile).Name & " ( " & x & " )."
+            .Label2.Text = lbl & " Cleaning " & My.Computer.FileSystem.GetFileInfo(pathfile).Name & " ( " & x & " )."
         End With
         Application.DoEvents()
     End Sub
