@@ -54,60 +54,60 @@ Module FileCleaner
                             ' writes over the existing bytes in place.
                             Using inFile As New System.IO.FileStream(pathfile, IO.FileMode.OpenOrCreate)
 
-                            progressCount = 0
-                            ' chunks is the count of whole 2 MiB chunks; progressStep is bytes per
-                            ' bar step, e.g. a 1,100 byte file with stepsPerPass = 11 gives 100.
-                            chunks = FileLen(pathfile) \ (2 * 1024 * 1024)
-                            progressStep = FileLen(pathfile) \ stepsPerPass
-                            ' A file smaller than stepsPerPass would give progressStep = 0 and a
-                            ' division by zero in x \ progressStep and progressCount Mod progressStep.
-                            If progressStep = 0 Then progressStep = 1
+                                progressCount = 0
+                                ' chunks is the count of whole 2 MiB chunks; progressStep is bytes per
+                                ' bar step, e.g. a 1,100 byte file with stepsPerPass = 11 gives 100.
+                                chunks = FileLen(pathfile) \ (2 * 1024 * 1024)
+                                progressStep = FileLen(pathfile) \ stepsPerPass
+                                ' A file smaller than stepsPerPass would give progressStep = 0 and a
+                                ' division by zero in x \ progressStep and progressCount Mod progressStep.
+                                If progressStep = 0 Then progressStep = 1
 
-                            If FileLen(pathfile) > (2 * 1024 * 1024) Then
-                                If FileLen(pathfile) Mod (2 * 1024 * 1024) > 0 Then
-                                    For x = 0 To chunks - 1
-                                        methode(rounds, pass)
-                                        For i = 0 To (2 * 1024 * 1024) - 1
-                                            checkpb()
-                                            inFile.WriteByte(ar(i))
+                                If FileLen(pathfile) > (2 * 1024 * 1024) Then
+                                    If FileLen(pathfile) Mod (2 * 1024 * 1024) > 0 Then
+                                        For x = 0 To chunks - 1
+                                            methode(rounds, pass)
+                                            For i = 0 To (2 * 1024 * 1024) - 1
+                                                checkpb()
+                                                inFile.WriteByte(ar(i))
+                                            Next
                                         Next
-                                    Next
+                                        methode(rounds, pass)
+                                        ' x indexes ar from 0, so the tail reuses the start of the
+                                        ' freshly filled buffer.
+                                        For x = 0 To FileLen(pathfile) Mod (2 * 1024 * 1024) - 1
+                                            inFile.WriteByte(ar(x))
+                                        Next
+                                    Else
+                                        For x = 0 To chunks - 1
+                                            methode(rounds, pass)
+                                            For i = 0 To (2 * 1024 * 1024) - 1
+                                                checkpb()
+                                                inFile.WriteByte(ar(i))
+                                            Next
+                                        Next
+                                    End If
+                                Else
                                     methode(rounds, pass)
-                                    ' x indexes ar from 0, so the tail reuses the start of the
-                                    ' freshly filled buffer.
-                                    For x = 0 To FileLen(pathfile) Mod (2 * 1024 * 1024) - 1
+                                    For x = 0 To FileLen(pathfile) - 1
+                                        If x > 0 Then
+                                            If (x \ progressStep) > progressCount Then
+                                                .StatusProgressBar.PerformStep()
+                                                Application.DoEvents()
+                                                progressCount = x \ progressStep
+                                            End If
+                                        End If
                                         inFile.WriteByte(ar(x))
                                     Next
-                                Else
-                                    For x = 0 To chunks - 1
-                                        methode(rounds, pass)
-                                        For i = 0 To (2 * 1024 * 1024) - 1
-                                            checkpb()
-                                            inFile.WriteByte(ar(i))
-                                        Next
-                                    Next
-                                End If
-                            Else
-                                methode(rounds, pass)
-                                For x = 0 To FileLen(pathfile) - 1
-                                    If x > 0 Then
-                                        If (x \ progressStep) > progressCount Then
-                                            .StatusProgressBar.PerformStep()
-                                            Application.DoEvents()
-                                            progressCount = x \ progressStep
-                                        End If
+                                    ' Tiny files yield few or no steps, so the bar is set to 50, which
+                                    ' is within both possible maxima.
+                                    If FileLen(pathfile) < 50 Then
+                                        .StatusProgressBar.Value = 50
                                     End If
-                                    inFile.WriteByte(ar(x))
-                                Next
-                                ' Tiny files yield few or no steps, so the bar is set to 50, which
-                                ' is within both possible maxima.
-                                If FileLen(pathfile) < 50 Then
-                                    .StatusProgressBar.Value = 50
                                 End If
-                            End If
 
-                            inFile.Flush()
-                            inFile.Close()
+                                inFile.Flush()
+                                inFile.Close()
                             End Using
                         Next
                     Next
