@@ -53,7 +53,7 @@ Public Class create
         ' Inputs stay disabled while writing, because DoEvents during the write would otherwise
         ' let Create or Browse start again.
         control(False)
-        Dim created As Boolean = createb(Me.TextBox1.Text, CLng(Me.TextBox2.Text), cb)
+        Dim created As Boolean = createb(Me.TextBox1.Text, ukuranfile, cb)
         Application.DoEvents()
         Threading.Thread.Sleep(10)
         If created Then MsgBox(" Create Binary SUCCESS", MsgBoxStyle.Information, "Success")
@@ -62,7 +62,6 @@ Public Class create
 
     Private Function createb(ByVal pathfile As String, ByVal fl As Long, ByVal c As Integer) As Boolean
         Dim r As New Random
-        Dim fs As System.IO.FileStream
         Dim i, a1 As Integer
         If System.IO.File.Exists(pathfile) Then
             ' Clearing attributes lets Kill remove a read-only file; CreateNew below throws if the
@@ -73,8 +72,7 @@ Public Class create
 
         Call cekcb(c)
         Try
-            fs = New System.IO.FileStream(pathfile, System.IO.FileMode.CreateNew)
-            Using fs
+            Using fs As New System.IO.FileStream(pathfile, System.IO.FileMode.CreateNew)
             progressCount = 0
             ' Number of full 2 MiB blocks, e.g. fl = 5,000,000 gives 2 blocks and a 805,696-byte
             ' tail.
@@ -122,7 +120,6 @@ Public Class create
                     End If
                     fs.WriteByte(buffer(i))
                 Next
-                If fl < 100 Then WriteProgressBar.Value = 100
             End If
             WriteProgressBar.Value = 100
             fs.Flush()
@@ -192,8 +189,6 @@ Public Class create
     Private Sub TextBox2_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox2.KeyUp
         If Not IsNumeric(TextBox2.Text) Then
             MsgBox("Please insert numeric only", MsgBoxStyle.Critical, "Error")
-        Else
-
         End If
     End Sub
 End Class
