@@ -73,59 +73,59 @@ Public Class create
         Call cekcb(c)
         Try
             Using fs As New System.IO.FileStream(pathfile, System.IO.FileMode.CreateNew)
-            progressCount = 0
-            ' Number of full 2 MiB blocks, e.g. fl = 5,000,000 gives 2 blocks and a 805,696-byte
-            ' tail.
-            Dim binary As Integer = fl \ 2097152
-            ' One bar step per 1% of the file; the minimum of 1 keeps the Mod and division defined
-            ' when fl < 100.
-            progressStep = fl \ 100
-            If progressStep = 0 Then progressStep = 1
-            If fl > 2097152 Then
-                If ((fl Mod 2097152) > 0) Then
-                    For i = 0 To (binary - 1)
-                        ' Random mode refills the buffer per block so blocks differ; zero and one
-                        ' modes reuse the cekcb fill.
-                        If c = 2 Then r.NextBytes(buffer)
-                        For a1 = 0 To 2097151
-                            Call checkpbc()
-                            fs.WriteByte(buffer(a1))
+                progressCount = 0
+                ' Number of full 2 MiB blocks, e.g. fl = 5,000,000 gives 2 blocks and a 805,696-byte
+                ' tail.
+                Dim binary As Integer = fl \ 2097152
+                ' One bar step per 1% of the file; the minimum of 1 keeps the Mod and division defined
+                ' when fl < 100.
+                progressStep = fl \ 100
+                If progressStep = 0 Then progressStep = 1
+                If fl > 2097152 Then
+                    If ((fl Mod 2097152) > 0) Then
+                        For i = 0 To (binary - 1)
+                            ' Random mode refills the buffer per block so blocks differ; zero and one
+                            ' modes reuse the cekcb fill.
+                            If c = 2 Then r.NextBytes(buffer)
+                            For a1 = 0 To 2097151
+                                Call checkpbc()
+                                fs.WriteByte(buffer(a1))
+                            Next
                         Next
-                    Next
+                        If c = 2 Then r.NextBytes(buffer)
+                        ' Tail bytes do not advance the bar; it is set to 100 once all writes finish.
+                        For i = 0 To (fl Mod 2097152) - 1
+                            fs.WriteByte(buffer(i))
+                        Next
+                    Else
+                        For i = 0 To (binary - 1)
+                            If c = 2 Then r.NextBytes(buffer)
+                            For a1 = 0 To 2097151
+                                Call checkpbc()
+                                fs.WriteByte(buffer(a1))
+                            Next
+                        Next
+                    End If
+                Else
                     If c = 2 Then r.NextBytes(buffer)
-                    ' Tail bytes do not advance the bar; it is set to 100 once all writes finish.
-                    For i = 0 To (fl Mod 2097152) - 1
+                    ' Here fl is at most 2,097,152, so i stays inside the buffer.
+                    For i = 0 To fl - 1
+                        If i > 0 Then
+                            If (i \ progressStep) > progressCount Then
+                                WriteProgressBar.PerformStep()
+                                System.Windows.Forms.Application.DoEvents()
+                                progressCount = i \ progressStep
+                            End If
+
+                        End If
                         fs.WriteByte(buffer(i))
                     Next
-                Else
-                    For i = 0 To (binary - 1)
-                        If c = 2 Then r.NextBytes(buffer)
-                        For a1 = 0 To 2097151
-                            Call checkpbc()
-                            fs.WriteByte(buffer(a1))
-                        Next
-                    Next
                 End If
-            Else
-                If c = 2 Then r.NextBytes(buffer)
-                ' Here fl is at most 2,097,152, so i stays inside the buffer.
-                For i = 0 To fl - 1
-                    If i > 0 Then
-                        If (i \ progressStep) > progressCount Then
-                            WriteProgressBar.PerformStep()
-                            System.Windows.Forms.Application.DoEvents()
-                            progressCount = i \ progressStep
-                        End If
-
-                    End If
-                    fs.WriteByte(buffer(i))
-                Next
-            End If
-            WriteProgressBar.Value = 100
-            fs.Flush()
-            fs.Close()
-            WriteProgressBar.Value = 0
-            System.Windows.Forms.Application.DoEvents()
+                WriteProgressBar.Value = 100
+                fs.Flush()
+                fs.Close()
+                WriteProgressBar.Value = 0
+                System.Windows.Forms.Application.DoEvents()
             End Using
             Return True
         Catch ex As Exception
