@@ -14,17 +14,17 @@ Public Class Form2
                             ByVal e As System.Windows.Forms.DragEventArgs) _
                             Handles Me.DragDrop
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
-            Dim imagefiles() As String = e.Data.GetData(DataFormats.FileDrop)
-            For i = 0 To imagefiles.Length - 1
+            Dim paths() As String = e.Data.GetData(DataFormats.FileDrop)
+            For i = 0 To paths.Length - 1
                 ' Attributes are reset to normal before listing, so read-only or hidden items can
                 ' later be overwritten and renamed.
-                SetAttr(imagefiles(i), vbNormal)
+                SetAttr(paths(i), vbNormal)
                 ' lb acts as the duplicate check, so dropping the same path twice adds it only
                 ' once to the lists.
-                If Not (Form1.lb.Items.Contains(imagefiles(i))) Then
-                    Form1.lb.Items.Add(imagefiles(i))
-                    Form1.ListView1.Items.Add(imagefiles(i))
-                    Form1.cekfile(imagefiles(i))
+                If Not (Form1.lb.Items.Contains(paths(i))) Then
+                    Form1.lb.Items.Add(paths(i))
+                    Form1.ListView1.Items.Add(paths(i))
+                    Form1.cekfile(paths(i))
                 End If
             Next
             ' Both labels show the same totals after every drop.
